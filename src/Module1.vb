@@ -160,7 +160,7 @@ Module Module1
                                 Sub(root) ScanDirectorySafe(root, SetTrovarNomi, risultati, nomiTrovati))
                        End Sub)
         ' Settings.Save() non serve qui, il singolo corso non viene salvato
-        Return risultati.ToDictionary
+        Return risultati.ToDictionary(Function(kvp) kvp.Key, Function(kvp) kvp.Value)
     End Function
 
     ''Scannerizziamo tutte le cartelle per cercare la lista dei progarmmi
@@ -174,9 +174,9 @@ Module Module1
         Dim listaSalvata = My.Settings.ListaPercorsiProgrammi
         If listaSalvata IsNot Nothing AndAlso listaSalvata.Count > 0 Then
             For Each file In listaSalvata
-                If Path.Exists(file) Then
+                If IO.File.Exists(file) OrElse Directory.Exists(file) Then
                     ' Keys are file names without extension, so two saved paths with the same name
-                    ' make Add throw. Path.Exists also accepts a folder.
+                    ' make Add throw. A folder is accepted as well as a file.
                     risultati.Add(Path.GetFileNameWithoutExtension(file), file)
                 End If
             Next
