@@ -19,6 +19,9 @@ Public Class FrmInizioAnno
         ("teletrasporto", My.Resources.logo_teletrasporto, Function() My.Resources.teletrasporto),
         ("volo", My.Resources.logo_volo, Function() My.Resources.volo)}
 
+    ''' <summary>La ricerca dei corsi in corso, o l'ultima fatta.</summary>
+    Friend Ricerca As Task = Task.CompletedTask
+
     Private Sub FrmInizioAnno_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         'Un pulsante per corso, prima di quello di MathMagic
         For Each corso In Corsi
@@ -28,6 +31,7 @@ Public Class FrmInizioAnno
                 .BackgroundImage = My.Resources.pulsante,
                 .BackgroundImageLayout = ImageLayout.Stretch,
                 .Image = corso.Logo}
+            AddHandler pulsante.Click, AddressOf ApriCorso
             FlpCorsi.Controls.Add(pulsante)
         Next
         FlpCorsi.Controls.SetChildIndex(BtnMathMagic, FlpCorsi.Controls.Count - 1)
@@ -38,6 +42,61 @@ Public Class FrmInizioAnno
             Location = LayoutManager.LastLocation
         End If
         WindowState = LayoutManager.LastState
+        AvviaRicerca()
+    End Sub
+
+    Private Async Sub AvviaRicerca()
+        Ricerca = CercaCorsi()
+        Await Ricerca
+    End Sub
+
+    ''' <summary>
+    ''' Trova i corsi e MathMagic. Un pulsante è attivo solo se il suo programma è stato trovato; il
+    ''' percorso trovato resta nel suo Tag.
+    ''' </summary>
+    Private Async Function CercaCorsi() As Task
+        For Each pulsante As Control In FlpCorsi.Controls
+            pulsante.Enabled = False
+        Next
+        Dim trovati = Await TrovaCorsi(Corsi.Select(Function(c) c.Nome))
+        For Each corso In Corsi
+            Dim pulsante = FlpCorsi.Controls(corso.Nome)
+            pulsante.Enabled = trovati.ContainsKey(corso.Nome)
+            pulsante.Tag = If(pulsante.Enabled, trovati(corso.Nome), Nothing)
+        Next
+
+        If Not IO.File.Exists(My.Settings.MathMagicPath) Then
+            ' Stessa cartella di TrovaCorsi: RootPath se esiste, altrimenti le cartelle predefinite
+            Dim cartella = If(IO.Directory.Exists(My.Settings.RootPath), My.Settings.RootPath, "")
+            Dim magic = Await TrovaMagic("MathMagic", cartella)
+            My.Settings.MathMagicPath = If(magic.Values.FirstOrDefault(), "")
+        End If
+        BtnMathMagic.Enabled = IO.File.Exists(My.Settings.MathMagicPath)
+        BtnMathMagic.Tag = My.Settings.MathMagicPath
+    End Function
+
+    ''' <summary>Cerca di nuovo da capo, nella cartella data o ("") in quelle predefinite.</summary>
+    Private Sub RicercaDa(cartella As String)
+        My.Settings.RootPath = cartella
+        My.Settings.ListaPercorsiProgrammi?.Clear()
+        My.Settings.MathMagicPath = ""
+        AvviaRicerca()
+    End Sub
+
+    Private Sub ApriCorso(sender As Object, e As EventArgs) Handles BtnMathMagic.Click
+        Process.Start(CStr(CType(sender, Control).Tag))
+    End Sub
+
+    Private Sub BtnCartella_Click(sender As Object, e As EventArgs) Handles BtnCartella.Click
+        Using dialogo As New FolderBrowserDialog()
+            If dialogo.ShowDialog(Me) = DialogResult.OK Then
+                RicercaDa(dialogo.SelectedPath)
+            End If
+        End Using
+    End Sub
+
+    Private Sub BtnReset_Click(sender As Object, e As EventArgs) Handles BtnReset.Click
+        RicercaDa("")
     End Sub
 
     Private Sub FrmInizioAnno_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing

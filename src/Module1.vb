@@ -2,8 +2,8 @@ Imports System.IO
 Imports System.Collections.Concurrent
 Module Module1
     ''' <summary>
-    ''' Total number of names wanted. ScanDirectorySafe stops once its result count reaches it, and
-    ''' only TrovaCorsi sets it.
+    ''' Total number of names wanted by TrovaCorsi, which returns from a saved list that holds them
+    ''' all.
     ''' </summary>
     Private nProgrammi As Integer
     Public numerocorso As Integer
@@ -58,8 +58,9 @@ Module Module1
          End Function
 
         While Stack.Count > 0
-            ' Checked before each folder, not after each file.
-            If risultati.Count = nProgrammi Then
+            ' Stops once every name in setNomi is found. Checked before each folder, not after
+            ' each file.
+            If risultati.Count = setNomi.Count Then
                 Exit While
             End If
             Dim current = Stack.Pop()
@@ -154,8 +155,7 @@ Module Module1
                                    End Try
                                Next
                            End If
-                           ' The early stop inside the scan compares against nProgrammi, which
-                           ' this function does not set.
+                           ' The scan stops early once the one name is found.
                            Parallel.ForEach(Percorsi,
                                 Sub(root) ScanDirectorySafe(root, SetTrovarNomi, risultati, nomiTrovati))
                        End Sub)

@@ -1,13 +1,9 @@
 Public Class AvvioTest
     <Fact>
     Public Sub SiApreMassimizzataConUnPulsantePerCorsoEMathMagic()
-        Using f As New FrmInizioAnno()
-            f.Show()
+        Using f = Apri(NuovaCartella())
             ' Mono legge sempre Normal da WindowState: conta lo spazio che il gestore delle finestre le dà.
-            Dim limite = Date.Now.AddSeconds(5)
-            While Not f.Bounds.Contains(Screen.PrimaryScreen.WorkingArea) AndAlso Date.Now < limite
-                Application.DoEvents()
-            End While
+            Attendi(Function() f.Bounds.Contains(Screen.PrimaryScreen.WorkingArea), 5)
             Assert.True(f.Bounds.Contains(Screen.PrimaryScreen.WorkingArea))
             Assert.Equal({"addizione", "animali", "classificazioni", "decina", "futuro", "incantesimi", "mente", "misura",
                           "numeri", "percorsi", "piantei", "pozioni", "problemi", "sottrazione", "teletrasporto", "volo",
