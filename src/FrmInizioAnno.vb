@@ -21,6 +21,8 @@ Public Class FrmInizioAnno
 
     ''' <summary>La ricerca dei corsi in corso, o l'ultima fatta.</summary>
     Friend Ricerca As Task = Task.CompletedTask
+    ''' <summary>Suoni al passaggio del puntatore.</summary>
+    Friend ReadOnly Audio As New AudioManager()
 
     Private Sub FrmInizioAnno_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         'Un pulsante per corso, prima di quello di MathMagic
@@ -33,7 +35,13 @@ Public Class FrmInizioAnno
                 .Image = corso.Logo}
             AddHandler pulsante.Click, AddressOf ApriCorso
             FlpCorsi.Controls.Add(pulsante)
+            'Il corso si legge solo con l'aiuto lettura
+            If corso.Suono IsNot Nothing Then
+                Audio.Register(pulsante, Function() If(aiutolettura, corso.Suono(), Nothing), stopOnClick:=True)
+            End If
         Next
+        'La casella si legge sempre, per chi non sa ancora leggere
+        Audio.Register(ChkAiutoLettura, Function() My.Resources.aiutolettura)
         FlpCorsi.Controls.SetChildIndex(BtnMathMagic, FlpCorsi.Controls.Count - 1)
 
         'Ultima disposizione della finestra
@@ -93,6 +101,10 @@ Public Class FrmInizioAnno
                 RicercaDa(dialogo.SelectedPath)
             End If
         End Using
+    End Sub
+
+    Private Sub ChkAiutoLettura_CheckedChanged(sender As Object, e As EventArgs) Handles ChkAiutoLettura.CheckedChanged
+        aiutolettura = ChkAiutoLettura.Checked
     End Sub
 
     Private Sub BtnReset_Click(sender As Object, e As EventArgs) Handles BtnReset.Click
