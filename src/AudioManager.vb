@@ -110,7 +110,7 @@ Public Class AudioManager
         If TypeOf obj Is String Then
             Dim r = CStr(obj)
             If IO.File.Exists(r) Then
-                Return New FileStream(r, FileMode.Open, FileAccess.Read, FileShare.Read)
+                Return New MemoryStream(IO.File.ReadAllBytes(r))
             End If
         End If
         Return Nothing

@@ -139,7 +139,7 @@ Module Module1
         End If
         'Trova le cartelle di primo livello
         Dim risultati As New ConcurrentDictionary(Of String, String)
-        Dim nomiTrovati As New ConcurrentDictionary(Of String, Boolean)
+        Dim nomiTrovati As New ConcurrentDictionary(Of String, Boolean)(StringComparer.OrdinalIgnoreCase)
         Dim SetTrovarNomi As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase) From {nameProg}
 
         'Scannerizziamo tutte le cartelle (ogni ramo in parallelo)
@@ -187,7 +187,7 @@ Module Module1
         End If
 
         Dim risultatiConcorrente As New ConcurrentDictionary(Of String, String)
-        Dim nomiTrovati As New ConcurrentDictionary(Of String, Boolean)
+        Dim nomiTrovati As New ConcurrentDictionary(Of String, Boolean)(StringComparer.OrdinalIgnoreCase)
         ' 2. Cerca nel percorso del settings se specificato
         ' Togli dalla lista quelli già trovati
         Dim DaTrovare As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)

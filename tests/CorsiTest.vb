@@ -21,6 +21,16 @@ Public Class CorsiTest
     End Sub
 
     <Fact>
+    Public Sub UnNomeInDueCartelleConMaiuscoleDiverseContaUnaVolta()
+        Dim cartella = NuovaCartella()
+        Dim percorsi = {CopiaExe(Path.Combine(cartella, "a"), "volo"), CopiaExe(Path.Combine(cartella, "b"), "Volo")}
+        Using f = Apri(cartella)
+            Assert.Contains(f.FlpCorsi.Controls("volo").Tag, percorsi)
+            Assert.Equal(1, My.Settings.ListaPercorsiProgrammi.Count)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub UnaListaSalvataCompletaBastaSenzaCercare()
         Dim salvati = Nomi.Select(Function(n) CopiaExe(NuovaCartella(), n)).ToArray()
         Using f = Apri(NuovaCartella(), salvati)
