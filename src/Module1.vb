@@ -27,10 +27,10 @@ Module Module1
             Percorsi.Add(desktop)
         End If
 
-        'Aggiungi Windows
-        Dim windows = Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86)
-        If Directory.Exists(windows) Then
-            Percorsi.Add(windows)
+        'Aggiungi Programmi
+        Dim programmi = Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86)
+        If Directory.Exists(programmi) Then
+            Percorsi.Add(programmi)
         End If
         Return Percorsi
     End Function
