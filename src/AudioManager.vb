@@ -76,8 +76,7 @@ Public Class AudioManager
             Return
         End If
         'Audio asincrono dal provider
-        Dim result = _provider()
-        Dim stream = NormalizeToStream(result)
+        Dim stream = NormalizeToStream(_provider())
         If stream Is Nothing Then
             Return
         End If
